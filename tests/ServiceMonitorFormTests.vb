@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Drives ServiceMonitorForm as the program joins it, over services laid out in the stand-in's folder:
 ''' the database and the mediator are installed, the agent is not.
