@@ -110,6 +110,13 @@ Public Class ServiceMonitorForm
             'Ignorar la excepcion, no es posible detener y cerrar
         End Try
 
+        Try
+            sAgente.Close()
+            sAgente.Dispose()
+        Catch ex As NullReferenceException
+            'Ignorar la excepcion, no es posible detener y cerrar
+        End Try
+
         Application.Exit()
     End Sub
 
