@@ -7,7 +7,7 @@ Imports System.ServiceProcess
 ''' </summary>
 Public Class ServiceMonitorForm
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ServiceMonitorForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Lights and buttons are set once here; after that they change only when a button handler
         ' calls Check again.
         Check()
